@@ -48,7 +48,7 @@ Public Class BeltaLin
                 'Get bind key in settings.key
 
                 If pressedKey = My.Settings.bind_sr_skip Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=skip"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=skip"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     ' 500 ms keeps the hook handler short. A timeout throws, and the Catch below
@@ -58,7 +58,7 @@ Public Class BeltaLin
                     request.Abort()
                 End If
                 If pressedKey = My.Settings.bind_sr_voldown Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=decrease_volume"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=decrease_volume"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -66,7 +66,7 @@ Public Class BeltaLin
                     request.Abort()
                 End If
                 If pressedKey = My.Settings.bind_sr_volup Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=increase_volume"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=increase_volume"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -75,7 +75,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_sr_start Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=start"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=start"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -84,7 +84,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_sr_stop Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=stop"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=stop"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -93,7 +93,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_1 Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_1"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_1"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -102,7 +102,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_2 Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_2"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_2"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -111,7 +111,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_3 Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_3"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_3"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -120,7 +120,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_4 Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_4"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_4"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -129,7 +129,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_5 Then
-                    Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_5"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_5"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -274,7 +274,7 @@ Public Class BeltaLin
 
     ''' <summary>
     ''' Runs every 5 seconds once connected. It downloads the channel data and writes one text file
-    ''' per column under live_textes\&lt;table&gt;\.
+    ''' per column under live_textes/&lt;table&gt;/.
     ''' </summary>
     Private Async Sub HandleTimer(ByVal sender As Object, ByVal e As EventArgs)
         Await Task.Run(Sub()
@@ -283,7 +283,7 @@ Public Class BeltaLin
                            If Me.TextBoxWebAddress.Text.Trim <> Nothing Then
                                Try
                                    Dim channelData As New DataSet
-                                   Dim postData As String = "https://api.daltalor.tv:8030/v2/" + Me.TextBoxWebAddress.Text.Trim + "/channel_datas.xml"
+                                   Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/channel_datas.xml"
                                    Dim request As WebRequest = WebRequest.Create(postData)
                                    request.Timeout = 3000
                                    Dim response As WebResponse = request.GetResponse()
@@ -293,11 +293,11 @@ Public Class BeltaLin
                                        ' Table and column names come from the downloaded XML, so
                                        ' each path is checked before a directory is created or a
                                        ' file is written.
-                                       If Not IsInsideFolder("live_textes\", "live_textes\" + T.TableName + "\") Then
+                                       If Not IsInsideFolder("live_textes/", "live_textes/" + T.TableName + "/") Then
                                            Continue For
                                        End If
-                                       If Not Directory.Exists("live_textes\" + T.TableName + "\") Then
-                                           Directory.CreateDirectory("live_textes\" + T.TableName + "\")
+                                       If Not Directory.Exists("live_textes/" + T.TableName + "/") Then
+                                           Directory.CreateDirectory("live_textes/" + T.TableName + "/")
 
                                        End If
                                        For Each R In T.Rows
@@ -305,12 +305,12 @@ Public Class BeltaLin
                                                ' DataSet.ReadXml adds "<element>_Id" key columns
                                                ' when it infers nested elements; this one is not
                                                ' written out.
-                                               If C.ToString <> "datas_Id" AndAlso IsInsideFolder("live_textes\" + T.TableName + "\", "live_textes\" + T.TableName + "\daltalor_" + C.ToString + ".txt") Then
+                                               If C.ToString <> "datas_Id" AndAlso IsInsideFolder("live_textes/" + T.TableName + "/", "live_textes/" + T.TableName + "/daltalor_" + C.ToString + ".txt") Then
                                                    Dim writer As System.IO.StreamWriter
                                                    ' Append is False, so each file holds only the
                                                    ' latest value. When a table has several rows, the
                                                    ' last row's value is what remains.
-                                                   writer = My.Computer.FileSystem.OpenTextFileWriter("live_textes\" + T.TableName + "\daltalor_" + C.ToString + ".txt", False)
+                                                   writer = My.Computer.FileSystem.OpenTextFileWriter("live_textes/" + T.TableName + "/daltalor_" + C.ToString + ".txt", False)
                                                    writer.WriteLine(R(C).ToString)
                                                    writer.Close()
                                                End If

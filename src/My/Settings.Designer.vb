@@ -170,6 +170,15 @@ Namespace My
                 Me("bind_custom_5") = value
             End Set
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://api.daltalor.tv:8030/v2/")>  _
+        Public ReadOnly Property api_url() As String
+            Get
+                Return CType(Me("api_url"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
