@@ -164,6 +164,7 @@ Public Class BeltaLin
 
 
         AddHandler aTimer.Elapsed, AddressOf HandleTimer
+        aTimer.SynchronizingObject = Me
 
 
         aTimer.AutoReset = True
@@ -277,16 +278,18 @@ Public Class BeltaLin
     ''' per column under live_textes/&lt;table&gt;/.
     ''' </summary>
     Private Async Sub HandleTimer(ByVal sender As Object, ByVal e As EventArgs)
+        Dim key As String = Me.TextBoxWebAddress.Text.Trim
         Await Task.Run(Sub()
                            ' Comparing a String with Nothing treats Nothing as "", so an empty or
                            ' all-blank key skips the fetch.
-                           If Me.TextBoxWebAddress.Text.Trim <> Nothing Then
+                           If key <> Nothing Then
+                               Dim response As WebResponse = Nothing
                                Try
                                    Dim channelData As New DataSet
-                                   Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/channel_datas.xml"
+                                   Dim postData As String = My.Settings.api_url + key + "/channel_datas.xml"
                                    Dim request As WebRequest = WebRequest.Create(postData)
                                    request.Timeout = 3000
-                                   Dim response As WebResponse = request.GetResponse()
+                                   response = request.GetResponse()
                                    Dim rssReader As XmlReader = XmlReader.Create(response.GetResponseStream)
                                    channelData.ReadXml(rssReader)
                                    For Each T In channelData.Tables
@@ -323,6 +326,8 @@ Public Class BeltaLin
                                    ' Any failure (3 s timeout, bad XML, file error) drops this
                                    ' tick silently. The timer retries 5 seconds later.
                                    Return
+                               Finally
+                                   response?.Close()
                                End Try
                            End If
                        End Sub)

@@ -24,7 +24,7 @@ Public Class ChannelApiFixture
                                               End Sub
         Server.Start()
         Server.BeginOutputReadLine()
-        Assert.True(WaitFor(Function() Lines.Count > 0, 10))
+        Assert.True(SpinWait.SpinUntil(Function() Lines.Count > 0, 10000))
     End Sub
 
     Public ReadOnly Property Lines As List(Of String)
@@ -35,11 +35,14 @@ Public Class ChannelApiFixture
         End Get
     End Property
 
-    ''' <summary>Polls condition for up to the given seconds.</summary>
+    ''' <summary>Polls condition for up to the given seconds, handling the form's messages (the export timer's ticks) meanwhile.</summary>
     Public Shared Function WaitFor(condition As Func(Of Boolean), seconds As Integer) As Boolean
         Dim deadline = DateTime.Now.AddSeconds(seconds)
+        ' As in Application.Run, so that xunit does not wait for the ticks' Async Sub to end.
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Do Until condition()
             If DateTime.Now > deadline Then Return False
+            Application.DoEvents()
             Thread.Sleep(100)
         Loop
         Return True

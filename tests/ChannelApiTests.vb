@@ -61,8 +61,7 @@ Public Class ChannelApiTests
     Public Sub ABlankOrUnknownKeyWritesNothing()
         Dim before = Api.Lines.Count
         Connect("   ")
-        Thread.Sleep(Tick * 1000)
-        Assert.Equal(before, Api.Lines.Count)
+        Assert.False(ChannelApiFixture.WaitFor(Function() Api.Lines.Count > before, Tick))
         Assert.False(Directory.Exists("live_textes"))
 
         ' Each tick asks again, and a failed one leaves the form running.
@@ -70,5 +69,16 @@ Public Class ChannelApiTests
         Assert.True(ChannelApiFixture.WaitFor(Function() Api.Lines.FindAll(Function(line) line = "GET /v2/unknown-key/channel_datas.xml 404").Count = 2, 2 * Tick))
         Assert.False(Directory.Exists("live_textes"))
         Assert.False(Form.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedWriteLeavesTheLaterTicksRunning()
+        ' A folder where the key's file goes makes the first write of each tick fail.
+        Directory.CreateDirectory("live_textes/datas/daltalor_key.txt")
+        Dim before = Api.Lines.Count
+        Connect("connect-key")
+        Assert.True(ChannelApiFixture.WaitFor(Function() Api.Lines.Skip(before).Count(Function(line) line = "GET /v2/connect-key/channel_datas.xml 200") = 3, 3 * Tick))
+        Directory.Delete("live_textes/datas/daltalor_key.txt")
+        Assert.True(ChannelApiFixture.WaitFor(Function() Exported("datas", "key") = "connect-key", Tick))
     End Sub
 End Class
