@@ -43,7 +43,7 @@ Partial Class BeltaLin
         Me.GeckoWebBrowser1 = New Gecko.GeckoWebBrowser()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.TextBoxWebAddress = New System.Windows.Forms.TextBox()
+        Me.TextBoxAppKey = New System.Windows.Forms.TextBox()
         Me.ButtonClose = New System.Windows.Forms.Button()
         Me.ButtonGet = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
@@ -289,7 +289,7 @@ Partial Class BeltaLin
         'Panel1
         '
         Me.Panel1.Controls.Add(Me.Label11)
-        Me.Panel1.Controls.Add(Me.TextBoxWebAddress)
+        Me.Panel1.Controls.Add(Me.TextBoxAppKey)
         Me.Panel1.Controls.Add(Me.ButtonClose)
         Me.Panel1.Controls.Add(Me.ButtonGet)
         Me.Panel1.Controls.Add(Me.Button1)
@@ -308,16 +308,16 @@ Partial Class BeltaLin
         Me.Label11.TabIndex = 7
         Me.Label11.Text = "APP Key:"
         '
-        'TextBoxWebAddress
+        'TextBoxAppKey
         '
-        Me.TextBoxWebAddress.BackColor = System.Drawing.SystemColors.AppWorkspace
-        Me.TextBoxWebAddress.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TextBoxWebAddress.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TextBoxWebAddress.Location = New System.Drawing.Point(87, 7)
-        Me.TextBoxWebAddress.Name = "TextBoxWebAddress"
-        Me.TextBoxWebAddress.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.TextBoxWebAddress.Size = New System.Drawing.Size(645, 22)
-        Me.TextBoxWebAddress.TabIndex = 0
+        Me.TextBoxAppKey.BackColor = System.Drawing.SystemColors.AppWorkspace
+        Me.TextBoxAppKey.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TextBoxAppKey.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBoxAppKey.Location = New System.Drawing.Point(87, 7)
+        Me.TextBoxAppKey.Name = "TextBoxAppKey"
+        Me.TextBoxAppKey.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.TextBoxAppKey.Size = New System.Drawing.Size(645, 22)
+        Me.TextBoxAppKey.TabIndex = 0
         '
         'ButtonClose
         '
@@ -491,7 +491,7 @@ Partial Class BeltaLin
     Friend WithEvents ButtonClose As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents ButtonGet As System.Windows.Forms.Button
-    Friend WithEvents TextBoxWebAddress As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxAppKey As System.Windows.Forms.TextBox
     Friend WithEvents GeckoWebBrowser1 As Gecko.GeckoWebBrowser
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label

@@ -48,7 +48,7 @@ Public Class BeltaLin
                 'Get bind key in settings.key
 
                 If pressedKey = My.Settings.bind_sr_skip Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=skip"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=skip"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     ' 500 ms keeps the hook handler short. A timeout throws, and the Catch below
@@ -58,7 +58,7 @@ Public Class BeltaLin
                     request.Abort()
                 End If
                 If pressedKey = My.Settings.bind_sr_voldown Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=decrease_volume"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=decrease_volume"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -66,7 +66,7 @@ Public Class BeltaLin
                     request.Abort()
                 End If
                 If pressedKey = My.Settings.bind_sr_volup Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=increase_volume"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=increase_volume"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -75,7 +75,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_sr_start Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=start"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=start"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -84,7 +84,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_sr_stop Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/song_request?action=stop"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=stop"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -93,7 +93,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_1 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_1"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_1"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -102,7 +102,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_2 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_2"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_2"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -111,7 +111,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_3 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_3"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_3"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -120,7 +120,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_4 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_4"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_4"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -129,7 +129,7 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_5 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxWebAddress.Text.Trim + "/daltalor_app?action=custom_5"
+                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_5"
                     Dim request As WebRequest = WebRequest.Create(postData)
                     request.Method = "POST"
                     request.Timeout = 500
@@ -171,9 +171,9 @@ Public Class BeltaLin
         aTimer.Enabled = True
 
         ' The key is saved untrimmed, while every request uses the trimmed text.
-        My.Settings.auth_key = TextBoxWebAddress.Text
+        My.Settings.auth_key = TextBoxAppKey.Text
         My.Settings.Save()
-        Me.GeckoWebBrowser1.Navigate("https://tools.daltalor.tv/app/loggin.php?key=" + Me.TextBoxWebAddress.Text.Trim)
+        Me.GeckoWebBrowser1.Navigate("https://tools.daltalor.tv/app/loggin.php?key=" + Me.TextBoxAppKey.Text.Trim)
         Me.GeckoWebBrowser1.Refresh()
 
 
@@ -181,7 +181,7 @@ Public Class BeltaLin
     Private Sub rssFeed_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.GeckoWebBrowser1.Navigate("https://tools.daltalor.tv/app/unloggued.php?v=3.0")
         Me.GeckoWebBrowser1.Refresh()
-        TextBoxWebAddress.Text = My.Settings.auth_key
+        TextBoxAppKey.Text = My.Settings.auth_key
 
         If My.Settings.bind_sr_start IsNot "" Then Button3.Text = My.Settings.bind_sr_start
         If My.Settings.bind_sr_stop IsNot "" Then Button4.Text = My.Settings.bind_sr_stop
@@ -278,7 +278,7 @@ Public Class BeltaLin
     ''' per column under live_textes/&lt;table&gt;/.
     ''' </summary>
     Private Async Sub HandleTimer(ByVal sender As Object, ByVal e As EventArgs)
-        Dim key As String = Me.TextBoxWebAddress.Text.Trim
+        Dim key As String = Me.TextBoxAppKey.Text.Trim
         Await Task.Run(Sub()
                            ' Comparing a String with Nothing treats Nothing as "", so an empty or
                            ' all-blank key skips the fetch.

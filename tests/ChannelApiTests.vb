@@ -20,7 +20,7 @@ Public Class ChannelApiTests
     End Sub
 
     Private Sub Connect(key As String)
-        Form.TextBoxWebAddress.Text = key
+        Form.TextBoxAppKey.Text = key
         Form.ButtonGet.PerformClick()
     End Sub
 

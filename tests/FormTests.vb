@@ -28,7 +28,7 @@ Public Class FormTests
         Settings.Reload()
 
         Form.Show()
-        Assert.Equal("saved-key", Form.TextBoxWebAddress.Text)
+        Assert.Equal("saved-key", Form.TextBoxAppKey.Text)
         Assert.Equal("F7", Form.Button3.Text)
         Assert.Equal("NumPad3", Form.Button11.Text)
         Assert.Equal("Bind Key", Form.Button4.Text)
