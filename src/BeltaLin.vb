@@ -48,8 +48,8 @@ Public Class BeltaLin
                 'Get bind key in settings.key
 
                 If pressedKey = My.Settings.bind_sr_skip Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=skip"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=skip"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     ' 500 ms keeps the hook handler short. A timeout throws, and the Catch below
                     ' then skips the remaining actions for this key.
@@ -58,16 +58,16 @@ Public Class BeltaLin
                     request.Abort()
                 End If
                 If pressedKey = My.Settings.bind_sr_voldown Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=decrease_volume"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=decrease_volume"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     request.Timeout = 500
                     request.GetResponse()
                     request.Abort()
                 End If
                 If pressedKey = My.Settings.bind_sr_volup Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=increase_volume"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=increase_volume"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     request.Timeout = 500
                     request.GetResponse()
@@ -75,8 +75,8 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_sr_start Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=start"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=start"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     request.Timeout = 500
                     request.GetResponse()
@@ -84,8 +84,8 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_sr_stop Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=stop"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/song_request?action=stop"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     request.Timeout = 500
                     request.GetResponse()
@@ -93,8 +93,8 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_1 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_1"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_1"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     request.Timeout = 500
                     request.GetResponse()
@@ -102,8 +102,8 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_2 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_2"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_2"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     request.Timeout = 500
                     request.GetResponse()
@@ -111,8 +111,8 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_3 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_3"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_3"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     request.Timeout = 500
                     request.GetResponse()
@@ -120,8 +120,8 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_4 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_4"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_4"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     request.Timeout = 500
                     request.GetResponse()
@@ -129,8 +129,8 @@ Public Class BeltaLin
 
                 End If
                 If pressedKey = My.Settings.bind_custom_5 Then
-                    Dim postData As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_5"
-                    Dim request As WebRequest = WebRequest.Create(postData)
+                    Dim url As String = My.Settings.api_url + Me.TextBoxAppKey.Text.Trim + "/daltalor_app?action=custom_5"
+                    Dim request As WebRequest = WebRequest.Create(url)
                     request.Method = "POST"
                     request.Timeout = 500
                     request.GetResponse()
@@ -178,7 +178,7 @@ Public Class BeltaLin
 
 
     End Sub
-    Private Sub rssFeed_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub BeltaLin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.GeckoWebBrowser1.Navigate("https://tools.daltalor.tv/app/unloggued.php?v=3.0")
         Me.GeckoWebBrowser1.Refresh()
         TextBoxAppKey.Text = My.Settings.auth_key
@@ -286,12 +286,12 @@ Public Class BeltaLin
                                Dim response As WebResponse = Nothing
                                Try
                                    Dim channelData As New DataSet
-                                   Dim postData As String = My.Settings.api_url + key + "/channel_datas.xml"
-                                   Dim request As WebRequest = WebRequest.Create(postData)
+                                   Dim url As String = My.Settings.api_url + key + "/channel_datas.xml"
+                                   Dim request As WebRequest = WebRequest.Create(url)
                                    request.Timeout = 3000
                                    response = request.GetResponse()
-                                   Dim rssReader As XmlReader = XmlReader.Create(response.GetResponseStream)
-                                   channelData.ReadXml(rssReader)
+                                   Dim channelReader As XmlReader = XmlReader.Create(response.GetResponseStream)
+                                   channelData.ReadXml(channelReader)
                                    For Each T In channelData.Tables
                                        ' Table and column names come from the downloaded XML, so
                                        ' each path is checked before a directory is created or a
